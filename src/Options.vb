@@ -115,12 +115,12 @@ Public Class Options
             ' stay unchecked TargetScore keeps its saved value and TSTarget is left as it was.
             My.Settings.TargetScore = 1000
             My.Settings.Save()
-            Table.TSTarget.Text = "Target Score: " + My.Settings.TargetScore
+            Table.TSTarget.Text = "Target Score: " & My.Settings.TargetScore
         End If
         If RBTarget500.Checked = True Then
             My.Settings.TargetScore = 500
             My.Settings.Save()
-            Table.TSTarget.Text = "Target Score: " + My.Settings.TargetScore
+            Table.TSTarget.Text = "Target Score: " & My.Settings.TargetScore
         End If
         My.Settings.Save()
     End Sub

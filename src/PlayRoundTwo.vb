@@ -302,4 +302,27 @@ Start2:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Ends the game once a player's TotalScore has reached the target; when both have, the higher
+    ''' total wins, and equal totals go to Winston. The win is counted and saved. Does nothing
+    ''' while neither has reached the target.
+    ''' </summary>
+    Public Sub TargetReached()
+        Dim Winner As String
+        If TotalScore(1) < My.Settings.TargetScore And TotalScore(2) < My.Settings.TargetScore Then
+            Exit Sub
+        End If
+        If TotalScore(1) > TotalScore(2) Then
+            Winner = My.Settings.Pname
+            My.Settings.GamesWonP += 1
+        Else
+            Winner = "Winston"
+            My.Settings.GamesWonW += 1
+        End If
+        My.Settings.Save()
+        GameStarted = False
+        Table.TSGenInfo.Text = My.Settings.Pname & " the game is over, press F2 for a new game."
+        MessageBox.Show(Winner & " has won the game with " & TotalScore(1) & " for " & My.Settings.Pname & " against " & TotalScore(2) & " for Winston.", "Game Over", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
 End Module

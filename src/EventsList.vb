@@ -1,0 +1,3 @@
+Public Class EventsList
+
+End Class

@@ -1,0 +1,3 @@
+Public Class SpecialOffer
+
+End Class
