@@ -52,7 +52,6 @@ Module ModDealClear
         Table.TSTricks.Text = "Tricks " & NumTricks
         RoundOne = True
         RoundTwo = False
-        PlayerMelding = False
         Table.TSRndNum.Text = "Round 1"
         Table.CmdSort.Visible = True
         Table.BtnSortSame.Visible = True

@@ -5,9 +5,6 @@
 ' </auto-generated>
 '------------------------------------------------------------------------------
 
-Option Strict On
-Option Explicit On
-
 Namespace My.Resources
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
