@@ -104,7 +104,7 @@ Module ModVarsSetUp
     ''' <summary>
     ''' Makes all 64 cards anew with their suit, rank and name. The suits come in blocks of 16 in
     ''' the order Diamonds, Clubs, Hearts, Spades, and within a block two of each rank in rank
-    ''' order: 7 and 8 are the jacks of diamonds, 15 and 16 the aces.
+    ''' order: 7 and 8 are the jacks of diamonds, 15 and 16 the aces of diamonds.
     ''' </summary>
     Sub NameCards()
         For I As Short = 1 To 64

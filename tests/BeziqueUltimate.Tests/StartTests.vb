@@ -31,6 +31,7 @@ Public Class StartTests
                 Dim Dialog As New Register
                 Dialog.Show()
                 Dialog.OKBtn.PerformClick()
+                Dialog.Close()
                 Assert.Equal(PlayerName, Settings.Pname)
                 Assert.False(Settings.Registered)
             End Sub)
