@@ -297,6 +297,7 @@ MakeDouble:
                 ' The swapped-in seven becomes the new up card, so a later dix by either side
                 ' finds a seven here and takes the meld branch instead.
                 UpCard = Swap7
+                DelayMS = My.Settings.Speed
                 Return True
             Else
                 Cards(Swap7).Melded() = True
@@ -321,9 +322,11 @@ MakeDouble:
                     ScoreLastMeld(Players.W) = 10 : ShowScoresMelds(Players.W)
                     SortC() : PlayerMelding = False
                 End If
+                DelayMS = My.Settings.Speed
                 Return True
             End If
         Else
+            DelayMS = My.Settings.Speed
             Return False
         End If
     End Function
@@ -464,7 +467,10 @@ MakeDouble:
             End If
         Next I
 
-        If CountFours < 4 Then Return False
+        If CountFours < 4 Then
+            DelayMS = My.Settings.Speed
+            Return False
+        End If
 GotFours:
         Dim X As Byte
         ' X counts the cards marked, so no more than four of the rank are flagged even when more
@@ -472,7 +478,7 @@ GotFours:
         X = 1
         If TheRank = Ranks.Jack Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Jack Then
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Jack And Cards(I).NoFours() = False Then
                     Cards(I).Melded() = True
                     Cards(I).NoFours() = True
                     Cards(I).Jacks(Who) = True
@@ -487,7 +493,7 @@ GotFours:
         X = 1
         If TheRank = Ranks.Queen Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Queen Then
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Queen And Cards(I).NoFours() = False Then
                     Cards(I).Melded() = True
                     Cards(I).NoFours() = True
                     Cards(I).Queens(Who) = True
@@ -503,7 +509,7 @@ GotFours:
         X = 1
         If TheRank = Ranks.King Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.King Then
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.King And Cards(I).NoFours() = False Then
                     Cards(I).Melded() = True
                     Cards(I).NoFours() = True
                     Cards(I).Kings(Who) = True
@@ -518,7 +524,7 @@ GotFours:
         X = 1
         If TheRank = Ranks.Ace Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Ace Then
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Ace And Cards(I).NoFours() = False Then
                     Cards(I).Melded() = True
                     Cards(I).NoFours() = True
                     Cards(I).Aces(Who) = True

@@ -22,12 +22,13 @@ Public Class MeldDeclarations
     End Sub
 
     ''' <summary>
-    ''' This is the cancel path, the way out without making a meld. Hiding the suit panel stops a
-    ''' reshown instance from opening partway through a marriage. Clearing PlayerMelding ends the
-    ''' melding step, as the other handlers do on success.
+    ''' This is the cancel path, the way out without making a meld. Hiding the suit panel and
+    ''' restoring the meld list stops a reshown instance from opening partway through a marriage.
+    ''' Clearing PlayerMelding ends the melding step, as the other handlers do on success.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCloseDeclarations.Click
         FramMarriage.Visible = False
+        FramDeclare.Visible = True
         BeziqueUltimate.ModVarsSetUp.PlayerMelding = False
         Me.Close()
     End Sub

@@ -88,8 +88,8 @@ Public Class Options
         My.Settings.Save()
         'Speed
         If RadioButtonFast.Checked = True Then
-            ' Fast, slow and medium are stored as 60, 400 and 200, and Options_Load tests these
-            ' exact numbers, so change both places together. Any other stored value leaves the
+            ' Fast, slow and medium are stored as 60, 400 and 200, and Options_Load and Table_Load
+            ' test these exact numbers, so change all three places together. Any other stored value leaves the
             ' designer default Medium checked, and OK then saves 200.
             My.Settings.Speed = 60
             My.Settings.Save()

@@ -11,6 +11,7 @@ Public Class Table
 
         Dim LGB As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 23), Color.DarkGreen, Color.MediumSpringGreen)
         g.FillRectangle(LGB, Me.ClientRectangle)
+        LGB.Dispose()
 
     End Sub
 
@@ -114,11 +115,6 @@ Public Class Table
         LblPScores.Text = My.Settings.Pname
         TSTrumps.Text = "Trumps"
 
-        ' Speed is overwritten with 200 and saved on every load. None of the 250, 500 or 50 checks
-        ' below can match here, and DelayMS starts at 200.
-        My.Settings.Speed = 200
-        My.Settings.Save()
-
         ModVarsSetUp.SortingSuits = True
         'Check to see if game has been registered
         If My.Settings.Registered = True Then
@@ -168,15 +164,15 @@ Public Class Table
             Options.RadiobuttonAniOn.Checked = True
         End If
 
-        If My.Settings.Speed = 250 Then
+        If My.Settings.Speed = 200 Then
             Options.RadioButtonMedium.Checked = True
         End If
 
-        If My.Settings.Speed = 500 Then
+        If My.Settings.Speed = 400 Then
             Options.RadioButtonSlow.Checked = True
         End If
 
-        If My.Settings.Speed = 50 Then
+        If My.Settings.Speed = 60 Then
             Options.RadioButtonFast.Checked = True
         End If
 
@@ -261,14 +257,14 @@ Public Class Table
             If PlayingFirst = Players.P And Cards(localcard).IsAt = Position.HandP Then
                 FirstCard = localcard
                 Cards(FirstCard).IsAt = Position.Played 'saved it so card will always show even after rub out
-                PauseIt()
                 PlayersTurn = False
+                PauseIt()
                 ModPlayRoundOne.PlayCard(Players.P, localcard)
                 ' In round two the hand is re-sorted after every play. Round one below does not
                 ' re-sort.
                 ModDealClear.SortAllP()
 
-            Else
+            ElseIf Cards(localcard).IsAt = Position.HandP Then
                 '2nd card in this round/trick
 
                 'if the card is wrong suit and there is a suit available and a trump get outta here
@@ -288,29 +284,27 @@ Public Class Table
                 If HasSuitLed(Players.P) AndAlso Cards(localcard).Suit = Cards(FirstCard).Suit Then
                     SecondCard = localcard
                     Cards(SecondCard).IsAt = Position.Played
-                    PauseIt()
                     PlayersTurn = False
+                    PauseIt()
                     ModPlayRoundOne.PlayCard(Players.P, localcard)
                     ModDealClear.SortAllP()
-                End If 'player selected right card
 
                 'CHECK FOR PLAYED TRUMP IF CANT FOLLOW SUIT
                 'player played Trump
-                If Not HasSuitLed(Players.P) And HasTrumps() And Cards(localcard).Suit = Trumps Then
+                ElseIf Not HasSuitLed(Players.P) And HasTrumps() And Cards(localcard).Suit = Trumps Then
                     SecondCard = localcard
                     Cards(SecondCard).IsAt = Position.Played
-                    PauseIt()
                     PlayersTurn = False
+                    PauseIt()
                     ModPlayRoundOne.PlayCard(Players.P, localcard)
                     ModDealClear.SortAllP()
-                End If
 
                 'CHECK FOR PLAYED ANY CARD IF CANT FOLLOW SUIT 
-                If Not HasSuitLed(Players.P) And Not HasTrumps() Then
+                ElseIf Not HasSuitLed(Players.P) And Not HasTrumps() Then
                     SecondCard = localcard
                     Cards(SecondCard).IsAt = Position.Played
-                    PauseIt()
                     PlayersTurn = False
+                    PauseIt()
                     ModPlayRoundOne.PlayCard(Players.P, localcard)
                     ModDealClear.SortAllP()
                 End If
@@ -327,6 +321,7 @@ Public Class Table
             ' Round one enforces no follow-suit or trump rules. Any card still in the hand may be
             ' played, whether leading or following.
             If PlayersTurn And Cards(localcard).IsAt = Position.HandP Then
+                PlayersTurn = False
                 If PlayingFirst = Players.P Then
                     FirstCard = localcard
                     Cards(FirstCard).IsAt = Position.Played 'saved it so card will always show even after rub out
@@ -336,7 +331,6 @@ Public Class Table
                     Cards(SecondCard).IsAt = Position.Played
                     PauseIt()
                 End If 'playing first
-                PlayersTurn = False
                 ModPlayRoundOne.PlayCard(Players.P, localcard)
             End If 'player his go and clicks
         End If  'which round

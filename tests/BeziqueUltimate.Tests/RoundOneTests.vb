@@ -30,6 +30,23 @@ Public Class RoundOneTests
     End Sub
 
     <Fact>
+    Sub AMarriageCancelledAtTheSuitChoiceReopensOnTheMeldList()
+        Run(Sub()
+                Dim Dialog As New MeldDeclarations
+                Dim ListShown As New List(Of Boolean)
+                AddHandler Dialog.VisibleChanged, Sub()
+                                                      If Not Dialog.Visible Then Exit Sub
+                                                      ListShown.Add(Dialog.FramDeclare.Visible)
+                                                      ClickOn(Dialog.CmdMakeMarriage)
+                                                  End Sub
+                Dialog.ShowDialog()
+                Dialog.ShowDialog()
+                Dialog.Dispose()
+                Assert.Equal({True, True}, ListShown)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub WinstonLeadsWinsTheTrickAndMeldsHisMarriage()
         Run(Sub()
                 Dim KingOfClubs As Short = CardNo(Ranks.King, Suits.Clubs)

@@ -71,17 +71,27 @@ Public Class RoundTwoTests
                 Follow(CardNo(Ranks.Ace, Suits.Clubs), EightOfTrumps)
                 Assert.Equal({"Must follow suit.", "Must follow suit."}, Answered)
                 Assert.True(PlayersTurn)
+                ' A second click while the first card pauses is not played.
+                DelayMS = 200
+                CardToPlay = EightOfTrumps
                 Follow(CardNo(Ranks.Ace, Suits.Clubs), SevenOfClubs)
+                CardToPlay = 0
+                DelayMS = 0
                 Assert.False(PlayersTurn)
                 Assert.Equal(SevenOfClubs, SecondCard)
+                Assert.Equal(Position.HandP, Cards(EightOfTrumps).IsAt)
 
                 Follow(CardNo(Ranks.Ace, Suits.Diamonds), SevenOfSpades)
                 Assert.Equal("Must play Trump when you have one.", Answered.Last())
                 Assert.Equal(Position.HandP, Cards(SevenOfSpades).IsAt)
                 Follow(CardNo(Ranks.Ace, Suits.Diamonds), EightOfTrumps)
                 Assert.Equal(EightOfTrumps, SecondCard)
+                Assert.Single(Global.BeziqueUltimate.My.MyProject.Forms.EventsList.LstEvents.Items.Cast(Of String).Where(Function(L) L.EndsWith(" played Eight of Hearts")))
 
                 Follow(CardNo(Ranks.Ace, Suits.Diamonds), SevenOfSpades)
+                Assert.Equal(SevenOfSpades, SecondCard)
+                Follow(CardNo(Ranks.Ace, Suits.Diamonds), CardNo(Ranks.Ace, Suits.Diamonds))
+                Assert.True(PlayersTurn)
                 Assert.Equal(SevenOfSpades, SecondCard)
                 Assert.Equal(3, Answered.Count)
             End Sub)

@@ -4,11 +4,13 @@ Public Class StartTests
     Sub StartShowsRegisterThenTheUnregisteredTableWithThePack()
         Run(Sub()
                 Dim Started As New Table
+                Settings.Speed = 60
                 Started.Show()
                 Try
                     Assert.Equal({"Register Bezique"}, Answered)
                     Assert.False(Settings.Registered)
                     Assert.Equal("Un-Registered copy of Bezique.", Started.Text)
+                    Assert.Equal(60, Settings.Speed)
                     Assert.Equal(PlayerName, Started.LblPlayer.Text)
                     Assert.Equal("Target: " & Settings.TargetScore, Started.TSTarget.Text)
                     Assert.StartsWith(PlayerName & " welcome to Bezique.", Started.TSGenInfo.Text)

@@ -80,8 +80,9 @@ Module UiThread
             Exit Sub
         Next
         If PlayersTurn And CardToPlay > 0 Then
-            ClickCard(CardToPlay)
+            Dim Card As Short = CardToPlay
             CardToPlay = 0
+            ClickCard(Card)
         End If
     End Sub
 
@@ -89,7 +90,11 @@ Module UiThread
     ''' Clicks a card's picture on the table as the player would.
     ''' </summary>
     Sub ClickCard(ByVal Number As Short)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(TheCards(Number), {EventArgs.Empty})
+        ClickOn(TheCards(Number))
+    End Sub
+
+    Sub ClickOn(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
     End Sub
 
     ''' <summary>
