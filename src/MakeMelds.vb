@@ -47,7 +47,7 @@ Module MakeMelds
         If HasFours(Players.W, Ranks.King, Position.HandW) Then Exit Sub
         If HasFours(Players.W, Ranks.Queen, Position.HandW) Then Exit Sub
         If HasFours(Players.W, Ranks.Jack, Position.HandW) Then Exit Sub
-        If MakeRunP(Players.W, Position.HandW) Then Exit Sub
+        If MakeRun(Players.W, Position.HandW) Then Exit Sub
 
     End Sub
 
@@ -56,31 +56,31 @@ Module MakeMelds
     ''' starts at 477 and steps 30 (477, 507, 537 and so on); P's row starts at 460 and steps 20.
     ''' </summary>
     Sub SortBezique(ByVal Who As Players)
-        Dim LastCard As Short
+        Dim I As Short
         Dim T As Short
         Dim Lft As Short
         Select Case Who
             Case Players.W
                 T = 27
                 Lft = 477
-                For LastCard = 1 To 64
-                    If Cards(LastCard).IsAt = Position.HandW AndAlso (Cards(LastCard).SingleBZ(Players.W) = True Or Cards(LastCard).DoubleBZ(Players.W) = True) AndAlso Cards(LastCard).SortBZ(Who) Then
-                        TheCards(LastCard).Image = Cards(LastCard).CardImage
-                        TheCards(LastCard).Left = Lft
-                        TheCards(LastCard).Top = T
-                        TheCards(LastCard).BringToFront()
+                For I = 1 To 64
+                    If Cards(I).IsAt = Position.HandW AndAlso (Cards(I).SingleBZ(Players.W) = True Or Cards(I).DoubleBZ(Players.W) = True) AndAlso Cards(I).SortBZ(Who) Then
+                        TheCards(I).Image = Cards(I).CardImage
+                        TheCards(I).Left = Lft
+                        TheCards(I).Top = T
+                        TheCards(I).BringToFront()
                         Lft += 30
                     End If
                 Next
             Case Players.P
                 T = 589
                 Lft = 460
-                For LastCard = 1 To 64
-                    If Cards(LastCard).IsAt = Position.HandP AndAlso (Cards(LastCard).SingleBZ(Players.P) = True Or Cards(LastCard).DoubleBZ(Players.P) = True) AndAlso Cards(LastCard).SortBZ(Who) Then
-                        TheCards(LastCard).Image = Cards(LastCard).CardImage
-                        TheCards(LastCard).Left = Lft
-                        TheCards(LastCard).Top = T
-                        TheCards(LastCard).BringToFront()
+                For I = 1 To 64
+                    If Cards(I).IsAt = Position.HandP AndAlso (Cards(I).SingleBZ(Players.P) = True Or Cards(I).DoubleBZ(Players.P) = True) AndAlso Cards(I).SortBZ(Who) Then
+                        TheCards(I).Image = Cards(I).CardImage
+                        TheCards(I).Left = Lft
+                        TheCards(I).Top = T
+                        TheCards(I).BringToFront()
                         Lft += 20
                     End If
                 Next
@@ -333,39 +333,39 @@ MakeDouble:
 
     ''' <summary>
     ''' Redraws every married card of Who at Where, 20 apart. For P the row starts at left 104 with
-    ''' LftC (486) as the top; for W it starts at left 104 with top 129.
+    ''' top 486; for W it starts at left 104 with top 129.
     ''' </summary>
     Sub SortMarriage(ByVal Who As Players, ByVal Where As Position)
-        Dim Lft As Short
-        Dim T As Short
-        Dim LastCard As Short
-        Dim C As Integer
-        Dim LftC As Integer
-        T = 129
-        C = 104
-        LftC = 486
-        Lft = 104
-        For LastCard = 1 To 64
-            If Cards(LastCard).IsAt = Where AndAlso Cards(LastCard).Marriage(Who) = True Then
-                TheCards(LastCard).Image = Cards(LastCard).CardImage
-                TheCards(LastCard).Visible = True
-                If Who = Players.P Then TheCards(LastCard).Left = Lft
-                If Who = Players.W Then TheCards(LastCard).Left = C
-                If Who = Players.P Then TheCards(LastCard).Top = LftC
-                If Who = Players.W Then TheCards(LastCard).Top = T
-                TheCards(LastCard).BringToFront()
+        Dim LftP As Short
+        Dim TopW As Short
+        Dim I As Short
+        Dim LftW As Integer
+        Dim TopP As Integer
+        TopW = 129
+        LftW = 104
+        TopP = 486
+        LftP = 104
+        For I = 1 To 64
+            If Cards(I).IsAt = Where AndAlso Cards(I).Marriage(Who) = True Then
+                TheCards(I).Image = Cards(I).CardImage
+                TheCards(I).Visible = True
+                If Who = Players.P Then TheCards(I).Left = LftP
+                If Who = Players.W Then TheCards(I).Left = LftW
+                If Who = Players.P Then TheCards(I).Top = TopP
+                If Who = Players.W Then TheCards(I).Top = TopW
+                TheCards(I).BringToFront()
                 ' Update repaints each card at once instead of waiting for the next paint.
-                TheCards(LastCard).Update()
+                TheCards(I).Update()
 
                 If Who = Players.P Then
-                    Lft += 20
+                    LftP += 20
                 End If
 
                 If Who = Players.W Then
-                    C += 20
+                    LftW += 20
                 End If
             End If
-        Next LastCard
+        Next I
         PlayCardDown()
     End Sub
 
@@ -451,7 +451,7 @@ MakeDouble:
     ''' </summary>
     Function HasFours(ByVal Who As Players, ByVal TheRank As Ranks, ByVal Where As Position) As Boolean
         ' The longer delay stays in force through the layout and is restored at the end of
-        ' SortFoursP.
+        ' SortFours.
         DelayMS = My.Settings.Speed + 250
 
         Dim FoundFourP As Boolean = False
@@ -535,7 +535,7 @@ GotFours:
             Next I
         End If
 
-        SortFoursP(Who, Where)
+        SortFours(Who, Where)
 
         ' Scores are Ace 100, King 80, Queen 60 and Jack 40. Each case returns, so the lines after
         ' the Select run only for other ranks.
@@ -602,7 +602,7 @@ GotFours:
         Return FoundFourP
     End Function
 
-    Sub SortFoursP(ByVal Who As Players, ByVal Where As Position)
+    Sub SortFours(ByVal Who As Players, ByVal Where As Position)
         Dim LftF As Short = 0
         Dim TopF As Short = 0
         If Who = Players.P Then
@@ -726,7 +726,7 @@ GotFours:
     ''' <summary>
     ''' Returns True when a trump sequence is melded.
     ''' </summary>
-    Function MakeRunP(ByVal Who As Players, ByVal Where As Position) As Boolean
+    Function MakeRun(ByVal Who As Players, ByVal Where As Position) As Boolean
         Dim Aces As Short
         Dim Tens As Short
         Dim Kings As Short

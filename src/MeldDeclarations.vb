@@ -26,7 +26,7 @@ Public Class MeldDeclarations
     ''' restoring the meld list stops a reshown instance from opening partway through a marriage.
     ''' Clearing PlayerMelding ends the melding step, as the other handlers do on success.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCloseDeclarations.Click
+    Private Sub BtnCloseDeclarations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCloseDeclarations.Click
         FramMarriage.Visible = False
         FramDeclare.Visible = True
         BeziqueUltimate.ModVarsSetUp.PlayerMelding = False
@@ -162,7 +162,7 @@ Public Class MeldDeclarations
     End Sub
 
     Private Sub CmdSequence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSequence.Click
-        If MakeMelds.MakeRunP(BeziqueUltimate.ModVarsSetUp.Players.P, BeziqueUltimate.ModVarsSetUp.Position.HandP) = True Then
+        If MakeMelds.MakeRun(BeziqueUltimate.ModVarsSetUp.Players.P, BeziqueUltimate.ModVarsSetUp.Position.HandP) = True Then
             Me.Close()
             BeziqueUltimate.ModVarsSetUp.PlayerMelding = False
         Else
