@@ -8,20 +8,19 @@ Module MakeMelds
         With Table
             Select Case Who
                 Case Players.P
-                    .LblLastMeldP.Text = ScoreLastMeld(1)
-                    ' ScoreLastMeld(Who) in the callers and the fixed 1 and 2 here agree only
-                    ' while Players.P is 1 and Players.W is 2. The caller must set ScoreLastMeld
-                    ' first; it is added to both the meld total and the game total.
-                    TotalMeldScores(1) += ScoreLastMeld(1)
-                    .LblTotalMeldsP.Text = TotalMeldScores(1)
-                    TotalScore(1) += ScoreLastMeld(1)
-                    .LblGameScoreP.Text = TotalScore(1)
+                    .LblLastMeldP.Text = ScoreLastMeld(Players.P)
+                    ' The caller must set ScoreLastMeld first; it is added to both the meld
+                    ' total and the game total.
+                    TotalMeldScores(Players.P) += ScoreLastMeld(Players.P)
+                    .LblTotalMeldsP.Text = TotalMeldScores(Players.P)
+                    TotalScore(Players.P) += ScoreLastMeld(Players.P)
+                    .LblGameScoreP.Text = TotalScore(Players.P)
                 Case Players.W
-                    .LblLastMeldW.Text = ScoreLastMeld(2)
-                    TotalMeldScores(2) += ScoreLastMeld(2)
-                    .LblTotalMeldsW.Text = TotalMeldScores(2)
-                    TotalScore(2) += ScoreLastMeld(2)
-                    .LblGameScoreW.Text = TotalScore(2)
+                    .LblLastMeldW.Text = ScoreLastMeld(Players.W)
+                    TotalMeldScores(Players.W) += ScoreLastMeld(Players.W)
+                    .LblTotalMeldsW.Text = TotalMeldScores(Players.W)
+                    TotalScore(Players.W) += ScoreLastMeld(Players.W)
+                    .LblGameScoreW.Text = TotalScore(Players.W)
             End Select
         End With
     End Sub
@@ -153,7 +152,7 @@ MakeSingle:
         SortBezique(Who)
         ScoreLastMeld(Who) = 40
         ShowScoresMelds(Who)
-        If Who = 2 Then
+        If Who = Players.W Then
             UpdateStatus("Winston melded Bezique for 40 points.", 1)
             UpdateStatus("========", 1)
             ScoreLastMeld(Who) = 0

@@ -28,8 +28,8 @@ Module ModDealClear
         With Table
             .LblLastMeldP.Text = 0 : .LblTotalMeldsP.Text = 0 : .LblLastTrickP.Text = 0 : .LblTotalTricksP.Text = 0
             .LblLastMeldW.Text = 0 : .LblTotalMeldsW.Text = 0 : .LblLastTrickW.Text = 0 : .LblTotTricksW.Text = 0
-            .LblGameScoreP.Text = TotalScore(1)
-            .LblGameScoreW.Text = TotalScore(2)
+            .LblGameScoreP.Text = TotalScore(Players.P)
+            .LblGameScoreW.Text = TotalScore(Players.W)
         End With
 
         ' Eight cards each, then the up card, which sets trumps; the other 47 are the stock.

@@ -167,13 +167,13 @@ Module ModPlayRoundOne
         With Table
             Select Case Who
                 Case Players.P
-                    .LblLastTrickP.Text = ScoreLastTrick(1)
-                    .LblTotalTricksP.Text = TotalTrickScores(1)
-                    .LblGameScoreP.Text = TotalScore(1)
+                    .LblLastTrickP.Text = ScoreLastTrick(Players.P)
+                    .LblTotalTricksP.Text = TotalTrickScores(Players.P)
+                    .LblGameScoreP.Text = TotalScore(Players.P)
                 Case Players.W
-                    .LblLastTrickW.Text = ScoreLastTrick(2)
-                    .LblTotTricksW.Text = TotalTrickScores(2)
-                    .LblGameScoreW.Text = TotalScore(2)
+                    .LblLastTrickW.Text = ScoreLastTrick(Players.W)
+                    .LblTotTricksW.Text = TotalTrickScores(Players.W)
+                    .LblGameScoreW.Text = TotalScore(Players.W)
             End Select
         End With
     End Sub

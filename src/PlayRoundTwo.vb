@@ -261,10 +261,9 @@ Start2:
         whowon = CheckWinner() ' CheckWinner say who won (doesn't count the cards yet).
 
         If whowon = Players.P Then    ' Player won trick
-            ' Index 1 holds the player's figures and index 2 holds Winston's, as in TotalScore.
-            ScoreLastTrick(1) = GetTrickScores()
+            ScoreLastTrick(Players.P) = GetTrickScores()
             ShowScoresTricks(Players.P)
-            UpdateStatus(My.Settings.Pname & " won trick with points " & ScoreLastTrick(1), 1)
+            UpdateStatus(My.Settings.Pname & " won trick with points " & ScoreLastTrick(Players.P), 1)
             UpdateStatus("========", 1)
             MoveWinCards(Players.P)
             PlayersTurn = True
@@ -273,9 +272,9 @@ Start2:
             Table.TSGenInfo.Text = My.Settings.Pname & " your turn, please click card to play"
             PauseIt()
         Else                                ' Winston won trick
-            ScoreLastTrick(2) = GetTrickScores()
+            ScoreLastTrick(Players.W) = GetTrickScores()
             ShowScoresTricks(Players.W)
-            UpdateStatus("Winston won trick with points " & ScoreLastTrick(2), 1)
+            UpdateStatus("Winston won trick with points " & ScoreLastTrick(Players.W), 1)
             UpdateStatus("========", 1)
             MoveWinCards(Players.W)
             PlayersTurn = False
@@ -290,14 +289,14 @@ Start2:
         ' running.
         If Not GameStarted Then Exit Sub
         ' Each of the three outcomes shows one message and then calls ClearItAll.
-        If TotalScore(1) > TotalScore(2) Then
-            MessageBox.Show(My.Settings.Pname & " game not over, but you are in the lead with " & TotalScore(1) & " against " & TotalScore(2) & " for Winston", "Round Won", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If TotalScore(Players.P) > TotalScore(Players.W) Then
+            MessageBox.Show(My.Settings.Pname & " game not over, but you are in the lead with " & TotalScore(Players.P) & " against " & TotalScore(Players.W) & " for Winston", "Round Won", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ClearItAll()
-        ElseIf TotalScore(1) < TotalScore(2) Then
-            MessageBox.Show(My.Settings.Pname & " game not over, but you have lost the lead with points " & TotalScore(1) & " against " & TotalScore(2) & " for Winston", "Round Won", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf TotalScore(Players.P) < TotalScore(Players.W) Then
+            MessageBox.Show(My.Settings.Pname & " game not over, but you have lost the lead with points " & TotalScore(Players.P) & " against " & TotalScore(Players.W) & " for Winston", "Round Won", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ClearItAll()
-        ElseIf TotalScore(1) = TotalScore(2) Then
-            MessageBox.Show(My.Settings.Pname & " game not over, but you are neck and neck with Winston " & TotalScore(1) & " against " & TotalScore(2) & " for Winston", "Round Won", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf TotalScore(Players.P) = TotalScore(Players.W) Then
+            MessageBox.Show(My.Settings.Pname & " game not over, but you are neck and neck with Winston " & TotalScore(Players.P) & " against " & TotalScore(Players.W) & " for Winston", "Round Won", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ClearItAll()
         End If
     End Sub
@@ -309,10 +308,10 @@ Start2:
     ''' </summary>
     Public Sub TargetReached()
         Dim Winner As String
-        If TotalScore(1) < My.Settings.TargetScore And TotalScore(2) < My.Settings.TargetScore Then
+        If TotalScore(Players.P) < My.Settings.TargetScore And TotalScore(Players.W) < My.Settings.TargetScore Then
             Exit Sub
         End If
-        If TotalScore(1) > TotalScore(2) Then
+        If TotalScore(Players.P) > TotalScore(Players.W) Then
             Winner = My.Settings.Pname
             My.Settings.GamesWonP += 1
         Else
@@ -322,7 +321,7 @@ Start2:
         My.Settings.Save()
         GameStarted = False
         Table.TSGenInfo.Text = My.Settings.Pname & " the game is over, press F2 for a new game."
-        MessageBox.Show(Winner & " has won the game with " & TotalScore(1) & " for " & My.Settings.Pname & " against " & TotalScore(2) & " for Winston.", "Game Over", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(Winner & " has won the game with " & TotalScore(Players.P) & " for " & My.Settings.Pname & " against " & TotalScore(Players.W) & " for Winston.", "Game Over", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 End Module
