@@ -171,7 +171,6 @@ MakeSingle:
         Dim P2 As Short
         Dim P3 As Short
         Dim P4 As Short
-        Dim MadeDoubleBZ As Boolean = False
         P1 = 7
         P2 = 8
         P3 = 57
@@ -206,39 +205,35 @@ MakeDouble:
         Cards(P4).NoPin() = True
         Cards(P3).NoPin() = True
         If Cards(P3).SortMarriage(Who) = True Then Cards(P3).SortMarriage(Who) = False
-        If Cards(P3).SortMarriage(Who) = True Then Cards(P3).SortMarriage(Who) = False
         SortBezique(Who)
-        MadeDoubleBZ = True
-        If MadeDoubleBZ = True Then
-            If AlreadyMeldedSingleBZ(Who) = True Then
-                ScoreLastMeld(Who) = 460
-                ShowScoresMelds(Who)
-                If Who = Players.P Then
-                    UpdateStatus(My.Settings.Pname & " scores 460 for Double Bezique", 1)
-                    UpdateStatus("========", 1)
-                    ScoreLastMeld(Who) = 0
-                Else
-                    UpdateStatus("Winston scores 460 for Double Bezique", 1)
-                    UpdateStatus("========", 1)
-                    ScoreLastMeld(Who) = 0
-                End If
+        If AlreadyMeldedSingleBZ(Who) = True Then
+            ScoreLastMeld(Who) = 460
+            ShowScoresMelds(Who)
+            If Who = Players.P Then
+                UpdateStatus(My.Settings.Pname & " scores 460 for Double Bezique", 1)
+                UpdateStatus("========", 1)
+                ScoreLastMeld(Who) = 0
             Else
-                ' Scores 500 when no single bezique was melded first, 460 otherwise, so a single
-                ' (40) followed by a double (460) still totals 500.
-                ScoreLastMeld(Who) = 500
-                ShowScoresMelds(Who)
-                If Who = Players.P Then
-                    UpdateStatus(My.Settings.Pname & " scores 500 for Double Bezique", 1)
-                    UpdateStatus("========", 1)
-                    ScoreLastMeld(Who) = 0
-                Else
-                    UpdateStatus("Winston scores 500 for Double Bezique", 1)
-                    UpdateStatus("========", 1)
-                    ScoreLastMeld(Who) = 0
-                End If
+                UpdateStatus("Winston scores 460 for Double Bezique", 1)
+                UpdateStatus("========", 1)
+                ScoreLastMeld(Who) = 0
             End If
-            Return True
+        Else
+            ' Scores 500 when no single bezique was melded first, 460 otherwise, so a single
+            ' (40) followed by a double (460) still totals 500.
+            ScoreLastMeld(Who) = 500
+            ShowScoresMelds(Who)
+            If Who = Players.P Then
+                UpdateStatus(My.Settings.Pname & " scores 500 for Double Bezique", 1)
+                UpdateStatus("========", 1)
+                ScoreLastMeld(Who) = 0
+            Else
+                UpdateStatus("Winston scores 500 for Double Bezique", 1)
+                UpdateStatus("========", 1)
+                ScoreLastMeld(Who) = 0
+            End If
         End If
+        Return True
     End Function
 
     ''' <summary>
@@ -261,10 +256,9 @@ MakeDouble:
         Next I
 
         If Found Then
-            ' The comparison parses as (Rank = Seven) = False, so this branch runs only when the
-            ' up card is not a seven. The seven is then exchanged for the up card; otherwise the
-            ' seven is only melded for 10.
-            If Cards(UpCard).Rank = Ranks.Seven = False Then
+            ' When the up card is not a seven, the seven is exchanged for it; otherwise the seven
+            ' is only melded for 10.
+            If Cards(UpCard).Rank <> Ranks.Seven Then
                 Cards(Swap7).MeldedDixSwap() = True
                 Cards(Swap7).IsAt() = Position.TrumpCard
                 TheCards(Swap7).Image = Cards(Swap7).CardImage
@@ -453,7 +447,6 @@ MakeDouble:
         ' SortFours.
         DelayMS = My.Settings.Speed + 250
 
-        Dim FoundFourP As Boolean = False
         Dim CountFours As Byte = 0
         For I As Short = 1 To 64
             ' Any suit counts. Cards with NoFours set are skipped, so cards already used in a four
@@ -598,7 +591,7 @@ GotFours:
                 Return True
         End Select
         DelayMS = My.Settings.Speed
-        Return FoundFourP
+        Return False
     End Function
 
     Sub SortFours(ByVal Who As Players, ByVal Where As Position)
@@ -731,7 +724,6 @@ GotFours:
         Dim Kings As Short
         Dim Queens As Short
         Dim Jacks As Short
-        Dim HasRun As Boolean = False
 
         Aces = 0
         Tens = 0
@@ -801,7 +793,7 @@ GotFours:
             SortC()
             Return True
         End If
-        Return HasRun
+        Return False
     End Function
 
 End Module

@@ -5,7 +5,6 @@ Module PlayRoundTwo
     ''' that suit; 0 is never a card index here.
     ''' </summary>
     Public Function LowestCardHandSuitW(ByVal WhichSuit As Suits) As Short
-        LowestCardHandSuitW = 0
         For Q As Short = 1 To 64
             If Cards(Q).IsAt = Position.HandW And Cards(Q).Suit = WhichSuit Then
                 If Cards(Q).Rank = Ranks.Seven Then
@@ -71,7 +70,6 @@ Module PlayRoundTwo
     ''' </summary>
     Public Function LowestCardHandW() As Short
         Dim I As Short
-        LowestCardHandW = 0
         For I = 1 To 64
             If Cards(I).IsAt = Position.HandW Then
                 If Cards(I).Rank = Ranks.Seven Then
@@ -132,10 +130,7 @@ Module PlayRoundTwo
     End Function
 
     Public Function FindCardPlayRnd2() As Short
-        Dim Status As Short
         Dim I As Short
-        Status = 0
-        I = 0
         If PlayingFirst = Players.W Then
             ' Leading order: trump Ace, then any Ace, then a Ten.
             For I = 1 To 64

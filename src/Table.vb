@@ -1,4 +1,3 @@
-Imports System.Math
 Public Class Table
 
     ''' <summary>
@@ -7,10 +6,8 @@ Public Class Table
     ''' </summary>
     Protected Overrides Sub OnPaint(e As System.Windows.Forms.PaintEventArgs)
 
-        Dim g As Graphics = e.Graphics
-
         Dim LGB As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 23), Color.DarkGreen, Color.MediumSpringGreen)
-        g.FillRectangle(LGB, Me.ClientRectangle)
+        e.Graphics.FillRectangle(LGB, Me.ClientRectangle)
         LGB.Dispose()
 
     End Sub
