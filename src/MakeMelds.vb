@@ -140,8 +140,8 @@ Module MakeMelds
 MakeSingle:
         ' Melded is set on both cards as well as SingleBZ, so the pair also counts as melded cards
         ' on the table.
-        Cards(P1).Melded() = True
-        Cards(P2).Melded() = True
+        Cards(P1).Melded = True
+        Cards(P2).Melded = True
 
         Cards(P1).SingleBZ(Who) = True
         Cards(P2).SingleBZ(Who) = True
@@ -178,10 +178,10 @@ MakeSingle:
         ' All four cards must be at TheWhere, and none may already be in a double or carry NoPin.
         ' NoPin is set below so the same four cannot score a second double.
         If Cards(P1).IsAt = TheWhere And Cards(P2).IsAt = TheWhere And Cards(P3).IsAt = TheWhere And Cards(P4).IsAt = TheWhere Then
-            If Cards(P1).DoubleBZ(Who) = False And Cards(P1).NoPin() = False Then
-                If Cards(P2).DoubleBZ(Who) = False And Cards(P2).NoPin() = False Then
-                    If Cards(P3).DoubleBZ(Who) = False And Cards(P3).NoPin() = False Then
-                        If Cards(P4).DoubleBZ(Who) = False And Cards(P4).NoPin() = False Then
+            If Cards(P1).DoubleBZ(Who) = False And Cards(P1).NoPin = False Then
+                If Cards(P2).DoubleBZ(Who) = False And Cards(P2).NoPin = False Then
+                    If Cards(P3).DoubleBZ(Who) = False And Cards(P3).NoPin = False Then
+                        If Cards(P4).DoubleBZ(Who) = False And Cards(P4).NoPin = False Then
                             GoTo MakeDouble
                         End If
                     End If
@@ -196,14 +196,14 @@ MakeDouble:
         Cards(P4).DoubleBZ(Who) = True
         Cards(P3).DoubleBZ(Who) = True
 
-        Cards(P1).Melded() = True
-        Cards(P2).Melded() = True
-        Cards(P4).Melded() = True
-        Cards(P3).Melded() = True
-        Cards(P1).NoPin() = True
-        Cards(P2).NoPin() = True
-        Cards(P4).NoPin() = True
-        Cards(P3).NoPin() = True
+        Cards(P1).Melded = True
+        Cards(P2).Melded = True
+        Cards(P4).Melded = True
+        Cards(P3).Melded = True
+        Cards(P1).NoPin = True
+        Cards(P2).NoPin = True
+        Cards(P4).NoPin = True
+        Cards(P3).NoPin = True
         If Cards(P3).SortMarriage(Who) = True Then Cards(P3).SortMarriage(Who) = False
         SortBezique(Who)
         If AlreadyMeldedSingleBZ(Who) = True Then
@@ -247,7 +247,7 @@ MakeDouble:
         ' meld the second on a later call.
         For I As Short = 1 To 64
             If Cards(I).IsAt = Where AndAlso (Cards(I).Rank = Ranks.Seven) AndAlso (Cards(I).Suit = Trumps) Then
-                If Cards(I).Melded = False And Cards(I).NoDix() = False Then
+                If Cards(I).Melded = False And Cards(I).NoDix = False Then
                     Swap7 = I
                     Found = True
                     Exit For
@@ -259,14 +259,14 @@ MakeDouble:
             ' When the up card is not a seven, the seven is exchanged for it; otherwise the seven
             ' is only melded for 10.
             If Cards(UpCard).Rank <> Ranks.Seven Then
-                Cards(Swap7).MeldedDixSwap() = True
-                Cards(Swap7).IsAt() = Position.TrumpCard
+                Cards(Swap7).MeldedDixSwap = True
+                Cards(Swap7).IsAt = Position.TrumpCard
                 TheCards(Swap7).Image = Cards(Swap7).CardImage
                 ' The seven is shown at 300,300 during the pause and moved to 4,180 after scoring.
                 TheCards(Swap7).Location = New Point(300, 300)
                 TheCards(Swap7).BringToFront()
                 ' The old up card goes into the hand the seven came from.
-                Cards(UpCard).IsAt() = Where
+                Cards(UpCard).IsAt = Where
                 PauseIt()
                 If Who = Players.W Then
                     ScoreLastMeld(Players.W) = 10
@@ -293,9 +293,9 @@ MakeDouble:
                 DelayMS = My.Settings.Speed
                 Return True
             Else
-                Cards(Swap7).Melded() = True
-                Cards(Swap7).MeldedDixMeld() = True
-                Cards(Swap7).NoDix() = True
+                Cards(Swap7).Melded = True
+                Cards(Swap7).MeldedDixMeld = True
+                Cards(Swap7).NoDix = True
                 If Who = Players.P Then
                     TheCards(Swap7).Location = New Point(568, 517)
                     TheCards(Swap7).BringToFront()
@@ -374,7 +374,7 @@ MakeDouble:
             ' Only the first eligible king and the first eligible queen of the suit are taken. A
             ' card already married, barred by NoMarriage, or in a sequence cannot marry.
             If Cards(I).IsAt = Where AndAlso Cards(I).Rank = Ranks.King And Cards(I).Suit = TheSuit Then
-                If Cards(I).Marriage(Who) = False And Cards(I).NoMarriage() = False And Cards(I).Sequence(Who) = False Then
+                If Cards(I).Marriage(Who) = False And Cards(I).NoMarriage = False And Cards(I).Sequence(Who) = False Then
                     P1 = I
                     Exit For
                 End If
@@ -386,7 +386,7 @@ MakeDouble:
 
         For I As Short = 1 To 64
             If Cards(I).IsAt = Where AndAlso Cards(I).Rank = Ranks.Queen And Cards(I).Suit = TheSuit Then
-                If Cards(I).Marriage(Who) = False And Cards(I).NoMarriage() = False And Cards(I).Sequence(Who) = False Then
+                If Cards(I).Marriage(Who) = False And Cards(I).NoMarriage = False And Cards(I).Sequence(Who) = False Then
                     P2 = I
                     Exit For
                 End If
@@ -395,13 +395,13 @@ MakeDouble:
         If P2 = 0 Then Return False
 
         If P1 > 0 And P2 > 0 Then
-            Cards(P2).Melded() = True
+            Cards(P2).Melded = True
             Cards(P2).Marriage(Who) = True
-            Cards(P2).NoMarriage() = True
+            Cards(P2).NoMarriage = True
             Cards(P2).SortMarriage(Who) = True
-            Cards(P1).Melded() = True
+            Cards(P1).Melded = True
             Cards(P1).Marriage(Who) = True
-            Cards(P1).NoMarriage() = True
+            Cards(P1).NoMarriage = True
             Cards(P1).SortMarriage(Who) = True
             SortMarriage(Who, Where)
             If TheSuit = Trumps Then
@@ -451,7 +451,7 @@ MakeDouble:
         For I As Short = 1 To 64
             ' Any suit counts. Cards with NoFours set are skipped, so cards already used in a four
             ' of a kind are not counted again.
-            If Cards(I).IsAt = Where AndAlso Cards(I).Rank = TheRank AndAlso Cards(I).NoFours() = False Then
+            If Cards(I).IsAt = Where AndAlso Cards(I).Rank = TheRank AndAlso Cards(I).NoFours = False Then
                 CountFours += 1
                 If CountFours >= 4 Then
                     GoTo GotFours
@@ -470,9 +470,9 @@ GotFours:
         X = 1
         If TheRank = Ranks.Jack Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Jack And Cards(I).NoFours() = False Then
-                    Cards(I).Melded() = True
-                    Cards(I).NoFours() = True
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Jack And Cards(I).NoFours = False Then
+                    Cards(I).Melded = True
+                    Cards(I).NoFours = True
                     Cards(I).Jacks(Who) = True
                     Cards(I).SortFours(Who) = True
                     Cards(I).SortBZ(Who) = False
@@ -485,9 +485,9 @@ GotFours:
         X = 1
         If TheRank = Ranks.Queen Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Queen And Cards(I).NoFours() = False Then
-                    Cards(I).Melded() = True
-                    Cards(I).NoFours() = True
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Queen And Cards(I).NoFours = False Then
+                    Cards(I).Melded = True
+                    Cards(I).NoFours = True
                     Cards(I).Queens(Who) = True
                     Cards(I).SortFours(Who) = True
                     Cards(I).SortMarriage(Who) = False
@@ -501,9 +501,9 @@ GotFours:
         X = 1
         If TheRank = Ranks.King Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.King And Cards(I).NoFours() = False Then
-                    Cards(I).Melded() = True
-                    Cards(I).NoFours() = True
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.King And Cards(I).NoFours = False Then
+                    Cards(I).Melded = True
+                    Cards(I).NoFours = True
                     Cards(I).Kings(Who) = True
                     Cards(I).SortFours(Who) = True
                     Cards(I).SortMarriage(Who) = False
@@ -516,9 +516,9 @@ GotFours:
         X = 1
         If TheRank = Ranks.Ace Then
             For I As Short = 1 To 64
-                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Ace And Cards(I).NoFours() = False Then
-                    Cards(I).Melded() = True
-                    Cards(I).NoFours() = True
+                If Cards(I).IsAt = Where And Cards(I).Rank = Ranks.Ace And Cards(I).NoFours = False Then
+                    Cards(I).Melded = True
+                    Cards(I).NoFours = True
                     Cards(I).Aces(Who) = True
                     Cards(I).SortFours(Who) = False
                     If X = 4 Then Exit For
@@ -733,7 +733,7 @@ GotFours:
         For X As Short = 1 To 64
             ' With two copies of a rank in trumps the later index wins, since each match
             ' overwrites the variable.
-            If Cards(X).IsAt = Where AndAlso Cards(X).Sequence(Who) = False And Cards(X).NoRuns() = False And Cards(X).Suit = Trumps Then
+            If Cards(X).IsAt = Where AndAlso Cards(X).Sequence(Who) = False And Cards(X).NoRuns = False And Cards(X).Suit = Trumps Then
                 If Cards(X).Rank = Ranks.Jack Then Jacks = X
                 If Cards(X).Rank = Ranks.Queen Then Queens = X
                 If Cards(X).Rank = Ranks.King Then Kings = X
@@ -749,31 +749,31 @@ GotFours:
         End If
 
         If Aces > 0 And Tens > 0 And Queens > 0 And Kings > 0 And Jacks > 0 Then
-            Cards(Jacks).Melded() = True
+            Cards(Jacks).Melded = True
             Cards(Jacks).Sequence(Who) = True
-            Cards(Jacks).NoRuns() = True
+            Cards(Jacks).NoRuns = True
             Cards(Jacks).SortRun(Who) = True
             Cards(Jacks).SortFours(Who) = False
 
-            Cards(Queens).Melded() = True
+            Cards(Queens).Melded = True
             Cards(Queens).Sequence(Who) = True
-            Cards(Queens).NoRuns() = True
+            Cards(Queens).NoRuns = True
             Cards(Queens).SortMarriage(Who) = False
             Cards(Queens).SortFours(Who) = False
 
-            Cards(Kings).Melded() = True
+            Cards(Kings).Melded = True
             Cards(Kings).Sequence(Who) = True
-            Cards(Kings).NoRuns() = True
+            Cards(Kings).NoRuns = True
             Cards(Kings).SortMarriage(Who) = False
             Cards(Kings).SortFours(Who) = False
 
-            Cards(Tens).Melded() = True
+            Cards(Tens).Melded = True
             Cards(Tens).Sequence(Who) = True
-            Cards(Tens).NoRuns() = True
+            Cards(Tens).NoRuns = True
 
-            Cards(Aces).Melded() = True
+            Cards(Aces).Melded = True
             Cards(Aces).Sequence(Who) = True
-            Cards(Aces).NoRuns() = True
+            Cards(Aces).NoRuns = True
             Cards(Aces).SortFours(Who) = False
 
             SortSeq(Who, Where)
