@@ -121,8 +121,6 @@ Public Class Table
         End If
 
         TSTarget.Text = "Target: " & My.Settings.TargetScore
-        LblPlayer.Text = My.Settings.Pname
-        LblPScores.Text = My.Settings.Pname
         TSGenInfo.Text = My.Settings.Pname & " welcome to Bezique. Press F2 for new game or change Options first."
         ' Only values 1 to 6 pick a back. Any other value leaves CardBack as it was. CardBack must
         ' be set before Dummy and SortPlacePack use it.
