@@ -261,8 +261,7 @@ Start2:
             UpdateStatus(My.Settings.Pname & " won trick with points " & ScoreLastTrick(Players.P), 1)
             UpdateStatus("========", 1)
             MoveWinCards(Players.P)
-            PlayersTurn = True
-            ' The trick winner leads the next trick.
+            ' The trick winner leads the next trick, clicked once the pause is over.
             PlayingFirst = Players.P : PlayingSecond = Players.W
             Table.TSGenInfo.Text = My.Settings.Pname & " your turn, please click card to play"
             PauseIt()

@@ -3,10 +3,11 @@ Public Class RoundTwoTests
     Private ReadOnly AceOfTrumps As Short = CardNo(Ranks.Ace, Suits.Hearts)
 
     ''' <summary>
-    ''' Sets up the 32nd trick, the player to lead the ace of trumps and Winston to follow.
+    ''' Sets up the 32nd trick, the player to lead the ace of trumps and Winston to follow. The
+    ''' player also holds the seven of clubs, clicked once more when ClickAgain is set.
     ''' </summary>
-    Private Sub LastTrick(ByVal ScoreP As Integer, ByVal ScoreW As Integer)
-        Rig(CardNo(Ranks.Nine, Suits.Hearts), {AceOfTrumps}, {CardNo(Ranks.Seven, Suits.Hearts)})
+    Private Sub LastTrick(ByVal ScoreP As Integer, ByVal ScoreW As Integer, Optional ByVal ClickAgain As Boolean = False)
+        Rig(CardNo(Ranks.Nine, Suits.Hearts), {AceOfTrumps, CardNo(Ranks.Seven, Suits.Clubs)}, {CardNo(Ranks.Seven, Suits.Hearts)})
         RoundOne = False
         RoundTwo = True
         NumTricks = 31
@@ -14,7 +15,8 @@ Public Class RoundTwoTests
         PlayingSecond = Players.W
         TotalScore(1) = ScoreP
         TotalScore(2) = ScoreW
-        CardToPlay = AceOfTrumps
+        CardsToPlay.Enqueue(AceOfTrumps)
+        If ClickAgain Then CardsToPlay.Enqueue(CardNo(Ranks.Seven, Suits.Clubs))
         Round2()
     End Sub
 
@@ -38,7 +40,12 @@ Public Class RoundTwoTests
         Run(Sub()
                 Dim WonP As Integer = Settings.GamesWonP
                 Dim WonW As Integer = Settings.GamesWonW
-                LastTrick(0, 50)
+                ' A click while the trick won pauses does not lead a trick after the last.
+                DelayMS = 200
+                LastTrick(0, 50, True)
+                CardsToPlay.Clear()
+                DelayMS = 0
+                Assert.DoesNotContain(PlayerName & " played Seven of Clubs", Global.BeziqueUltimate.My.MyProject.Forms.EventsList.LstEvents.Items.Cast(Of String))
                 Assert.Equal({"Round Won"}, Answered)
                 Assert.Equal(WonP, Settings.GamesWonP)
                 Assert.Equal(WonW, Settings.GamesWonW)
@@ -73,9 +80,9 @@ Public Class RoundTwoTests
                 Assert.True(PlayersTurn)
                 ' A second click while the first card pauses is not played.
                 DelayMS = 200
-                CardToPlay = EightOfTrumps
+                CardsToPlay.Enqueue(EightOfTrumps)
                 Follow(CardNo(Ranks.Ace, Suits.Clubs), SevenOfClubs)
-                CardToPlay = 0
+                CardsToPlay.Clear()
                 DelayMS = 0
                 Assert.False(PlayersTurn)
                 Assert.Equal(SevenOfClubs, SecondCard)

@@ -5,12 +5,12 @@ Imports System.Threading
 ''' Runs each test on one STA thread, where the game's default form instances live, with the
 ''' table loaded as the program loads it. A timer answers the dialogs that the game shows: the
 ''' Register dialog gets a name, the meld dialog is cancelled and a message box is closed; while
-''' Round2 waits for the player, it clicks CardToPlay.
+''' Round2 waits for the player, it clicks the next of CardsToPlay.
 ''' </summary>
 Module UiThread
 
     Public Const PlayerName As String = "Tester"
-    Public CardToPlay As Short
+    Public ReadOnly CardsToPlay As New Queue(Of Short)
     ' The titles of the dialogs answered, in order.
     Public ReadOnly Answered As New List(Of String)
     Private ReadOnly Jobs As New Concurrent.BlockingCollection(Of Action)
@@ -79,10 +79,8 @@ Module UiThread
             End If
             Exit Sub
         Next
-        If PlayersTurn And CardToPlay > 0 Then
-            Dim Card As Short = CardToPlay
-            CardToPlay = 0
-            ClickCard(Card)
+        If PlayersTurn And CardsToPlay.Count > 0 Then
+            ClickCard(CardsToPlay.Dequeue())
         End If
     End Sub
 
