@@ -89,8 +89,8 @@ Public Class Options
         'Speed
         If RadioButtonFast.Checked = True Then
             ' Fast, slow and medium are stored as 60, 400 and 200, and Options_Load and Table_Load
-            ' test these exact numbers, so change all three places together. Any other stored value leaves the
-            ' designer default Medium checked, and OK then saves 200.
+            ' test these exact numbers, so change all three places together. Any other stored
+            ' value leaves the designer default Medium checked, and OK then saves 200.
             My.Settings.Speed = 60
             My.Settings.Save()
         ElseIf RadioButtonSlow.Checked = True Then

@@ -18,10 +18,10 @@ Public Class DealTests
                 Assert.Equal(Players.P, PlayingFirst)
 
                 ' A new deal of the same game keeps the totals, with Winston now to lead.
-                TotalScore(1) = 120
-                TotalScore(2) = 90
+                TotalScore(Players.P) = 120
+                TotalScore(Players.W) = 90
                 ClearItAll()
-                Assert.Equal(120, TotalScore(1))
+                Assert.Equal(120, TotalScore(Players.P))
                 Assert.Equal("90", TheTable.LblGameScoreW.Text)
                 Assert.Equal(Players.W, PlayingFirst)
                 Assert.Equal(Position.Played, Cards(FirstCard).IsAt)
@@ -30,7 +30,7 @@ Public Class DealTests
                 ' A new game clears them.
                 GameStarted = False
                 ClearItAll()
-                Assert.Equal(0, TotalScore(1) + TotalScore(2))
+                Assert.Equal(0, TotalScore(Players.P) + TotalScore(Players.W))
                 Assert.Equal("0", TheTable.LblGameScoreP.Text)
             End Sub)
     End Sub

@@ -13,8 +13,8 @@ Public Class RoundTwoTests
         NumTricks = 31
         PlayingFirst = Players.P
         PlayingSecond = Players.W
-        TotalScore(1) = ScoreP
-        TotalScore(2) = ScoreW
+        TotalScore(Players.P) = ScoreP
+        TotalScore(Players.W) = ScoreW
         CardsToPlay.Enqueue(AceOfTrumps)
         If ClickAgain Then CardsToPlay.Enqueue(CardNo(Ranks.Seven, Suits.Clubs))
         Round2()
@@ -26,7 +26,7 @@ Public Class RoundTwoTests
                 Dim WonP As Integer = Settings.GamesWonP
                 Dim WonW As Integer = Settings.GamesWonW
                 LastTrick(Settings.TargetScore - 10, 0)
-                Assert.Equal(Settings.TargetScore, TotalScore(1))
+                Assert.Equal(Settings.TargetScore, TotalScore(Players.P))
                 Assert.Equal(WonP + 1, Settings.GamesWonP)
                 Assert.Equal(WonW, Settings.GamesWonW)
                 Assert.Equal({"Game Over"}, Answered)
@@ -49,8 +49,8 @@ Public Class RoundTwoTests
                 Assert.Equal({"Round Won"}, Answered)
                 Assert.Equal(WonP, Settings.GamesWonP)
                 Assert.Equal(WonW, Settings.GamesWonW)
-                Assert.Equal(10, TotalScore(1))
-                Assert.Equal(50, TotalScore(2))
+                Assert.Equal(10, TotalScore(Players.P))
+                Assert.Equal(50, TotalScore(Players.W))
                 Assert.True(GameStarted And RoundOne And PlayersTurn)
                 Assert.Equal(0, NumTricks)
                 Assert.Equal(8, CountAt(Position.HandP))
